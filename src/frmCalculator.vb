@@ -234,7 +234,7 @@ Public Class frmCalculator
                     ' The display still holds Operand1 here, since ClearDisplay only empties it on
                     ' the next digit, so 2 + = gives 4.
                     PerformOperation(Operand2) 'PERFORM LAST SPECIFIED OPERATION
-                    ReInitializeCalc()       'CLEAR OUT CALCULATOR
+                    If Not ErrorRaised Then ReInitializeCalc() 'CLEAR OUT CALCULATOR, BUT AN ERROR STAYS UNTIL C
                     Exit Sub
                 Else                         'USER ENTERING ANOTHER OPERATION BEFORE ENTERING ANOTHER NUMBER
                     ' A second operator with no number in between only swaps the pending operator:
@@ -246,7 +246,7 @@ Public Class frmCalculator
                 Operand1 = OutputWindow.Text
                 ClearDisplay = True
                 Operand2 = sender.text
-                If sender.text = "=" Then
+                If sender.text = "=" And Not ErrorRaised Then
                     ' After "=" the result stays on screen and ClearDisplay stays True, so the
                     ' next digit starts a new number.
                     ReInitializeCalc()
