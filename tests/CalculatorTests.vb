@@ -288,7 +288,7 @@ Public Class CalculatorTests
         Dim key As CustomButton = Calc.btnOff 'BottomCenter
         Dim whiteRows = Enumerable.Range(2, key.Height - 4).Where(Function(y) ScreenPixel(key, key.Width \ 2 - 2, y).GetBrightness > 0.9 OrElse ScreenPixel(key, key.Width \ 2 + 2, y).GetBrightness > 0.9).ToList
         Assert.NotEmpty(whiteRows)
-        Assert.True(whiteRows.Min >= key.Height \ 3, String.Join(",", whiteRows))
+        Assert.True(whiteRows.Min > key.Height \ 2, key.Height & ":" & String.Join(",", whiteRows)) 'In the lower half
     End Sub
 
     <Fact>
