@@ -21,7 +21,7 @@ Public Class CustomButton
     Private IsPressed As Boolean
 
     Public Sub New()
-        SetStyle(ControlStyles.OptimizedDoubleBuffer Or ControlStyles.ResizeRedraw Or ControlStyles.SupportsTransparentBackColor, True)
+        SetStyle(ControlStyles.OptimizedDoubleBuffer Or ControlStyles.ResizeRedraw, True)
         SetStyle(ControlStyles.StandardDoubleClick, False) 'Every click is a Click.
     End Sub
 
