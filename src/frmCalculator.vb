@@ -495,7 +495,7 @@ Public Class frmCalculator
 
     Private Sub btnMemoryRecall_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMemoryRecall.Click
         If ErrorRaised = True Then Exit Sub
-        variable1 = CDbl(OutputWindow.Text) 'ASSUME THAT THIS CORRECTLY READS FROM THE OUTPUTWINDOW
+        variable1 = Val(OutputWindow.Text) 'ASSUME THAT THIS CORRECTLY READS FROM THE OUTPUTWINDOW
         ' MR leaves ClearDisplay and NumberEntered as they were, so whether the next digit appends
         ' depends on the step before.
         OutputWindow.Text = memoryVariable.ToString
@@ -504,7 +504,7 @@ Public Class frmCalculator
 
     Private Sub btnMemoryStore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMemoryStore.Click
         If ErrorRaised = True Then Exit Sub
-        memoryVariable = CDbl(OutputWindow.Text)
+        memoryVariable = Val(OutputWindow.Text)
         ClearDisplay = True
         ' A Double used as a condition is true when non-zero, so the M indicator shows only while
         ' memory is non-zero; storing 0 hides it as MC does.
@@ -517,7 +517,7 @@ Public Class frmCalculator
 
     Private Sub btnMemoryPlus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMemoryPlus.Click
         If ErrorRaised = True Then Exit Sub
-        memoryVariable = memoryVariable + CDbl(OutputWindow.Text)
+        memoryVariable = memoryVariable + Val(OutputWindow.Text)
         ClearDisplay = True
         ' 5 M+ then 5 M- leaves 0 and hides the indicator.
         If memoryVariable Then
@@ -529,7 +529,7 @@ Public Class frmCalculator
 
     Private Sub btnMemoryMinus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMemoryMinus.Click
         If ErrorRaised = True Then Exit Sub
-        memoryVariable = memoryVariable - CDbl(OutputWindow.Text)
+        memoryVariable = memoryVariable - Val(OutputWindow.Text)
         ClearDisplay = True
         If memoryVariable Then
             lblMemory.Visible = True

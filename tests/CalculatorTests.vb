@@ -228,6 +228,8 @@ Public Class CalculatorTests
         Assert.Equal("0", Press("MR"))
         Press("0", "MS")
         Assert.False(Calc.lblMemory.Visible)
+        Assert.Equal("0", Press("C", "5", "±", "BS", "MR", "MS", "M+", "M-", "MR")) 'A lone "-" reads as 0.
+        Assert.False(Calc.lblMemory.Visible)
     End Sub
 
     <Fact>
