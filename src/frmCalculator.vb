@@ -561,8 +561,13 @@ Public Class frmCalculator
                 If maxNumberOfDecimals > 15 Then maxNumberOfDecimals = 15
                 ' Rounds to the larger count of decimals in the two texts, capped at 15 for
                 ' Math.Round. "0.3" - "0.1" rounds 0.19999999999999998 to 1 place, giving 0.2.
-                ' With no point, InStr is 0 and the count is the whole length.
-                OutputWindow.Text = CStr(Math.Round(Val(Operand1) - Val(OutputWindow.Text), maxNumberOfDecimals, MidpointRounding.AwayFromZero))
+                ' With no point, InStr is 0 and the count is the whole length. A text in exponent
+                ' form such as "2E-09" has no such count, so the difference is not rounded then.
+                If InStr(Operand1 & OutputWindow.Text, "E") > 0 Then
+                    OutputWindow.Text = (Val(Operand1) - Val(OutputWindow.Text)).ToString
+                Else
+                    OutputWindow.Text = CStr(Math.Round(Val(Operand1) - Val(OutputWindow.Text), maxNumberOfDecimals, MidpointRounding.AwayFromZero))
+                End If
             Case "÷"
                 Try
                     ' CDbl also throws on unreadable text, which lands in the same message.
