@@ -72,9 +72,9 @@ Public Class frmCalculator
         rbtnDeg.Checked = True
         lblDRG.Text = "Deg"
     End Sub
-    Private Sub frmCalculator_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave
+    Private Sub frmCalculator_FormClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosed
         Dim strFontPath As String = My.Application.Info.DirectoryPath & _
-        "\Font\cour.ttf"
+        "\Font\courbd.ttf"
         RemoveFontResource(strFontPath)
     End Sub
 
