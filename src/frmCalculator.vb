@@ -18,11 +18,11 @@ Public Class frmCalculator
     Private Declare Sub mouse_event Lib "user32.dll" (ByVal dwFlags As Integer, ByVal dx As Integer, ByVal dy As Integer, ByVal cButtons As Integer, ByVal dwExtraInfo As Integer)
 
     ''' <summary>
-    ''' Operand1 holds the left operand as display text; Operand2 holds the pending operator
+    ''' Operand1 holds the left operand as display text; Operation holds the pending operator
     ''' caption, "" when none.
     ''' </summary>
     Private Operand1 As String          'VARIABLES USED TO CALCULATE DESIRED RESULT
-    Private Operand2 As String
+    Private Operation As String
     ''' <summary>
     ''' ClearDisplay makes the next digit or point replace the display; NumberEntered records that a
     ''' number was entered since the last operator.
@@ -64,7 +64,7 @@ Public Class frmCalculator
         lblMemory.Visible = False
         OutputWindow.Text = "0"                         'DEFAULT TEXT ON STARTUP
         Operand1 = ""
-        Operand2 = ""
+        Operation = ""
         ClearDisplay = False
         NumberEntered = False
         ' Checking Deg raises CheckedChanged, which sets drg. Without it, drg stays 0 and the trig
@@ -214,18 +214,18 @@ Public Class frmCalculator
 
 #Region "OPERATION ENTRY SUBROUTINE"
     ''' <summary>
-    ''' Operand2 holds the pending operator caption, and "" means none. Example: 2 + 3 x 4 = shows 5
-    ''' at "x" (Operand1 "5", Operand2 "x") and 20 at "=". An "=" pressed with nothing pending is
+    ''' Operation holds the pending operator caption, and "" means none. Example: 2 + 3 x 4 = shows 5
+    ''' at "x" (Operand1 "5", Operation "x") and 20 at "=". An "=" pressed with nothing pending is
     ''' stored as the operator; PerformOperation has no case for it, so the next step keeps the
     ''' display as it is.
     ''' </summary>
     Private Sub OperationEntry(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPlus.MouseDown, btnMinus.MouseDown, btnDivide.MouseDown, btnMultiply.MouseDown, btnEquals.MouseDown
         If ErrorRaised = True Then Exit Sub
-        If Operand2 = "" Then
+        If Operation = "" Then
 
             Operand1 = OutputWindow.Text
             ClearDisplay = True
-            Operand2 = sender.text 'HOLDS THE OPERATION VALUE
+            Operation = sender.text 'HOLDS THE OPERATION VALUE
             NumberEntered = False
         Else
 
@@ -233,19 +233,19 @@ Public Class frmCalculator
                 If sender.text = "=" Then    'BUT USER HAS PRESSED EQUALS
                     ' The display still holds Operand1 here, since ClearDisplay only empties it on
                     ' the next digit, so 2 + = gives 4.
-                    PerformOperation(Operand2) 'PERFORM LAST SPECIFIED OPERATION
+                    PerformOperation(Operation) 'PERFORM LAST SPECIFIED OPERATION
                     If Not ErrorRaised Then ReInitializeCalc() 'CLEAR OUT CALCULATOR, BUT AN ERROR STAYS UNTIL C
                     Exit Sub
                 Else                         'USER ENTERING ANOTHER OPERATION BEFORE ENTERING ANOTHER NUMBER
                     ' A second operator with no number in between only swaps the pending operator:
                     ' 6 + x 2 = gives 12.
-                    Operand2 = sender.text    'USES NEWLY SELECTED OPERATION, LEAVES OPERAND1 UNCHANGED
+                    Operation = sender.text    'USES NEWLY SELECTED OPERATION, LEAVES OPERAND1 UNCHANGED
                 End If
             Else
-                PerformOperation(Operand2)
+                PerformOperation(Operation)
                 Operand1 = OutputWindow.Text
                 ClearDisplay = True
-                Operand2 = sender.text
+                Operation = sender.text
                 If sender.text = "=" And Not ErrorRaised Then
                     ' After "=" the result stays on screen and ClearDisplay stays True, so the
                     ' next digit starts a new number.
@@ -839,7 +839,7 @@ Public Class frmCalculator
     ''' </summary>
     Private Sub ReInitializeCalc()
         Operand1 = ""
-        Operand2 = ""
+        Operation = ""
         NumberEntered = False
         ErrorRaised = False
     End Sub
