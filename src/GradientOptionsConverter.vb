@@ -110,7 +110,6 @@ Public Class GradientOptionsConverter
                     End If
 
                     If Not IsNothing(Trim(CodeStrings(3))) Then 'Check for a mode.
-                        Dim names As New List(Of String)([Enum].GetNames(GetType(Drawing2D.LinearGradientMode)))
                         CodeStrings(3) = Trim(CodeStrings(3))
                         ' The match ignores case, so "vertical" gives Vertical. Enum.Parse also
                         ' accepts a number, so "1" gives Vertical.

@@ -53,11 +53,10 @@ Public Class frmCalculator
     ''' 14-pixel display font. The return value of AddFontResource is not checked.
     ''' </summary>
     Private Sub frmCalculator_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim ReturnValue As Long                         'ADD NON SYSTEM FONT FOR LATER USE IN PROGRAM
-        Dim myFont As Font
+        Dim myFont As Font                              'ADD NON SYSTEM FONT FOR LATER USE IN PROGRAM
         Dim strFontPath As String = My.Application.Info.DirectoryPath & _
         "\Font\courbd.ttf"
-        ReturnValue = AddFontResource(strFontPath)
+        AddFontResource(strFontPath)
         myFont = New Font("Courier New Bold", 14, _
         FontStyle.Bold, GraphicsUnit.Pixel)
         Me.OutputWindow.Font = myFont
@@ -584,7 +583,6 @@ Public Class frmCalculator
 
             Case "x"
                 Try
-                    Dim dblDummyCalc As Double = Val(OutputWindow.Text)
                     ' Overflow yields Infinity rather than an exception, so it is tested
                     ' explicitly; a product past about 1.8E308 shows "Overflow".
                     If Double.IsInfinity(Val(Operand1) * Val(OutputWindow.Text)) Then Throw New System.Exception
