@@ -406,7 +406,7 @@ Public Class frmCalculator
     End Sub
 #End Region
 
-#Region "SINGLE CALCULATIONS 0"
+#Region "SINGLE CALCULATIONS"
 
     ''' <summary>
     ''' CDbl throws on text it cannot read, so such a failure shows the division-by-zero message
@@ -477,7 +477,7 @@ Public Class frmCalculator
     ''' Dispatches on the caption, so with Inv on, the same buttons run "Asn", "Acs", "Atn" and the
     ''' roots.
     ''' </summary>
-    Private Sub SingleCalculations0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTan.Click, btnSin.Click, btnSquared.Click, btnPI.Click, btnCubed.Click, btnCos.Click
+    Private Sub SingleCalculations_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTan.Click, btnSin.Click, btnSquared.Click, btnPI.Click, btnCubed.Click, btnCos.Click
         If ErrorRaised = True Then Exit Sub
         PerformOperation(sender.text)
     End Sub
